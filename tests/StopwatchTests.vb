@@ -84,4 +84,20 @@ Public Class StopwatchTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub VersionOpensAboutWithNameAndVersion()
+        Dim name As String = Nothing, version As String = Nothing
+        WhenOpen(Of WMstopwatch.About)(Sub(a)
+                                           name = a.Label_name.Text
+                                           version = a.Label_version.Text
+                                           a.Close()
+                                       End Sub)
+        Using f As New WMstopwatch.Form1()
+            f.Show()
+            f.Button_version.PerformClick()
+        End Using
+        Assert.Equal("WMstopwatch", name)
+        Assert.Contains(GetType(WMstopwatch.About).Assembly.GetName().Version.ToString(), version)
+    End Sub
+
 End Class
