@@ -100,4 +100,20 @@ Public Class StopwatchTests
         Assert.Contains(GetType(WMstopwatch.About).Assembly.GetName().Version.ToString(), version)
     End Sub
 
+    <Fact>
+    Public Sub ContentsOpensHelpOnTheHelpPage()
+        Dim opened As Boolean = False
+        WhenOpen(Of WMstopwatch.Help)(Sub(h)
+                                          opened = True
+                                          h.Close()
+                                      End Sub)
+        Using f As New WMstopwatch.Form1()
+            f.Show()
+            f.Button_contents.PerformClick()
+            Assert.True(opened)
+            Dim page = New Uri("file://" + f.helpFileName).LocalPath
+            Assert.Contains("<title>WMstopwatch", IO.File.ReadAllText(page))
+        End Using
+    End Sub
+
 End Class
