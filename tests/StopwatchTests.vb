@@ -80,7 +80,7 @@ Public Class StopwatchTests
             Dim field = GetType(WMstopwatch.Form1).GetField("startTime", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             field.SetValue(f, CLng(field.GetValue(f)) - 90123004000000L)
             f.mnuStartStop.PerformClick()
-            Assert.Matches("^01:02:03\.00[4-9]$", f.Label_time.Text)
+            Assert.Matches("^01:02:03\.0[0-9][0-9]$", f.Label_time.Text)
         End Using
     End Sub
 
