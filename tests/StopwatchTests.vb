@@ -1,6 +1,3 @@
-Imports System.Windows.Forms
-Imports Xunit
-
 Public Class StopwatchTests
 
     Private Shared Function Elapsed(text As String) As TimeSpan
