@@ -154,6 +154,7 @@ Public Class Form1
         Dim HelpDlg As Help
         HelpDlg = New Help
         HelpDlg.ShowDialog()
+        HelpDlg.Dispose()
 
     End Sub
 
@@ -163,6 +164,7 @@ Public Class Form1
         Dim AboutDlg As About
         AboutDlg = New About
         AboutDlg.ShowDialog()
+        AboutDlg.Dispose()
 
     End Sub
 
