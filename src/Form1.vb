@@ -27,7 +27,7 @@ Public Class Form1
     Declare Function QueryPerformanceFrequency Lib "coredll.dll" (ByRef X As Long) As Short
 
     ' ヘルプファイル名
-    Public helpFileName As String = System.IO.Path.GetDirectoryName((System.Reflection.Assembly.GetExecutingAssembly().Location)).ToString() + "\" + "WMstopwatch.html"
+    Public helpFileName As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location) + "\" + "WMstopwatch.html"
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
