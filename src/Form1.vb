@@ -64,15 +64,12 @@ Public Class Form1
         Else
             ' スタートボタンが押された時の処理
             Dim freq As Long
-            Dim time2 As Long
 
             QueryPerformanceFrequency(freq)
 
             'カウント開始
-            ' 現在時刻を取得
-            QueryPerformanceCounter(time2)
-            ' タイマースタート時刻
-            startTime = time2
+            ' 現在時刻をタイマースタート時刻として取得
+            QueryPerformanceCounter(startTime)
 
             ' メニュー表示をストップへ変える
             mnuStartStop.Text = "ストップ"
